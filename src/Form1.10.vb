@@ -217,7 +217,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub SowWAZWASWACNotWorkedListAllBandMixModeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SowWAZWASWACNotWorkedListAllBandMixModeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SowWAZWASWACNotWorkedListAllBandMixModeToolStripMenuItem.Click
         ' Both labels' back and fore colors are set in each branch. This form is shown again on
         ' later clicks, and colors from an earlier theme would otherwise stay.
         With Form6

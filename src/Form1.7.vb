@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' Sets the tooltip to "series(label) : value". For series "20m" at point "05" with value 12,
     ''' it shows "20m(05) : 12". Other chart elements keep their default tooltip.
     ''' </summary>
-    Private Sub Chart5_GetToolTipText(sender As Object, e As DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub Chart5_GetToolTipText(sender As Object, e As DataVisualization.Charting.ToolTipEventArgs) Handles Chart5.GetToolTipText
 
         ' Check selected chart element and set tooltip text
         If (e.HitTestResult.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint) Then
@@ -26,7 +26,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same tooltip format as Chart5, applied to Chart6.
     ''' </summary>
-    Private Sub Chart6_GetToolTipText(sender As Object, e As DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub Chart6_GetToolTipText(sender As Object, e As DataVisualization.Charting.ToolTipEventArgs) Handles Chart6.GetToolTipText
 
         ' Check selected chart element and set tooltip text
         If (e.HitTestResult.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint) Then
@@ -660,7 +660,7 @@ Partial Public Class Form1
         Chart5.Visible = False
         Chart6.Visible = False
     End Sub
-    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
         Chart5.Visible = True
         Chart1.Visible = False
         Chart2.Visible = False
@@ -668,7 +668,7 @@ Partial Public Class Form1
         Chart4.Visible = False
         Chart6.Visible = False
     End Sub
-    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged
         Chart6.Visible = True
         Chart1.Visible = False
         Chart2.Visible = False

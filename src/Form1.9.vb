@@ -334,7 +334,7 @@ Partial Public Class Form1
     Private Sub DataGridView5_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
 
     End Sub
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Form9.Label3.Text = tempPSK
         Form9.Label4.Text = tempOthers
 
@@ -364,7 +364,7 @@ Partial Public Class Form1
         End With
         Form9.Show()
     End Sub
-    Private Sub GrayBackcolorToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub GrayBackcolorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GrayBackcolorToolStripMenuItem.Click
         ChangeBackcolor()
     End Sub
 
