@@ -12,6 +12,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Color.Teal, Color.Goldenrod}
 
         Private ReadOnly _toolTip As New ToolTip()
+        Private _shownTip As String = ""
         ' The pane last drawn, kept for finding the bar under the mouse.
         Private _pane As ZedGraph.GraphPane
 
@@ -130,7 +131,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 RaiseEvent GetToolTipText(Me, args)
                 tipText = args.Text
             End If
-            If tipText <> _toolTip.GetToolTip(Me) Then _toolTip.SetToolTip(Me, tipText)
+            If tipText = _shownTip Then Return
+            _shownTip = tipText
+            If tipText = "" Then _toolTip.Hide(Me) Else _toolTip.Show(tipText, Me, e.X + 12, e.Y + 16, 5000)
         End Sub
 
     End Class
