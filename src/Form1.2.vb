@@ -306,6 +306,14 @@ Partial Public Class Form1
         DXCCtotalAllTimeSSB = 0
         DXCCtotalAllTimeOthers = 0
         DXCCtotalAllTimeMix = 0
+        DXCCtempCW = ""
+        DXCCtempFT4 = ""
+        DXCCtempFT8 = ""
+        DXCCtempPSK = ""
+        DXCCtempRTTY = ""
+        DXCCtempSSB = ""
+        DXCCtempOthers = ""
+        DXCCtempMix = ""
 
         ' Same month suffixes 01 to 12 as the mode counters, repeated for the ten bands from 160
         ' to 6.
@@ -430,7 +438,7 @@ Partial Public Class Form1
         m10_11 = 0
         m6_11 = 0
 
-        m160_01 = 0
+        m160_12 = 0
         m80_12 = 0
         m40_12 = 0
         m30_12 = 0

@@ -3,16 +3,18 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Reads the logbook named by FileADIF one physical line at a time, rebuilds each record up to
-    ''' its &lt;EOR&gt; marker, and tallies it. Every complete record adds to numAll and the year
-    ''' list. Only records of strThisYear go on to the band, mode and award tallies. Only those also
-    ''' in strThisMonth feed the per-day tables. Only numAll and tempMode are reset here. Every
-    ''' other counter and temp list is added to from the value it holds on entry, so those must
-    ''' already be zero or empty if the results are to cover a single pass over the file.
+    ''' its &lt;EOR&gt; marker, and tallies it. Every complete record adds to numAll, the year list
+    ''' and the all-time tallies. Only records of strThisYear go on to the band, mode and award
+    ''' tallies. Only those also in strThisMonth feed the per-day tables. Only numAll, tempMode and
+    ''' tempPSK are reset here. Every other counter and temp list is added to from the value it
+    ''' holds on entry, so those must already be zero or empty if the results are to cover a single
+    ''' pass over the file.
     ''' </summary>
     Private Sub ReadADIF()
 
-        ' tempMode starts empty so that it lists only the modes found in this pass.
+        ' tempMode and tempPSK start empty so that they list only the modes found in this pass.
         tempMode = ""
+        tempPSK = ""
 
         'read WSJT ADIF
         Try
@@ -88,6 +90,60 @@ Partial Public Class Form1
                 tempYear = tempYear + strYear + vbCrLf
                 ComboBox1.Items.Add(strYear)
             End If
+
+            'get DXCC
+            posDXCC = InStr(strLine, "<DXCC:")
+            ' Only a one-digit DXCC length is read. "<DXCC:" is 6 characters, so the digit is
+            ' at posDXCC+6 and the value at posDXCC+8. The code is then padded to three digits
+            ' so every key has the same width in the temp lists and matches the three-digit
+            ' codes tested for states below. For example "<DXCC:1>7" gives "007", "<DXCC:2>54"
+            ' gives "054", and a three-digit value is left as it is.
+            lenDXCC = Val(Mid(strLine, posDXCC + 6, 1))
+            strDXCC = Mid(strLine, posDXCC + 8, lenDXCC)
+            ' A one-character "0" is left unpadded, so it stays distinct from any padded code.
+            If lenDXCC = 1 And strDXCC <> "0" Then
+                strDXCC = "00" + strDXCC
+            ElseIf lenDXCC = 2 Then
+                ' A two-digit code gets one leading zero, giving three digits.
+                strDXCC = "0" + strDXCC
+            End If
+
+            'get Mode and Submode
+            posMode = InStr(strLine, "<MODE:")
+            ' Only a one-digit mode length is read. "<MODE:" is 6 characters, so the digit is
+            ' at posMode+6 and the value at posMode+8. For example "<MODE:3>FT8" gives "FT8".
+            lenMode = Val(Mid(strLine, posMode + 6, 1))
+            strMode = Mid(strLine, posMode + 8, lenMode)
+
+            posSubMode = InStr(strLine, "<SUBMODE:")
+
+            If posSubMode <> 0 Then
+                ' "<SUBMODE:" is 9 characters, so the one-digit length is at posSubMode+9 and
+                ' the value at posSubMode+11. For example "<SUBMODE:3>FT4" gives "FT4".
+                lenSubMode = Val(Mid(strLine, posSubMode + 9, 1))
+
+                strSubMode = Mid(strLine, posSubMode + 11, lenSubMode)
+            End If
+
+            'All time
+            ' Every record of every year counts here, with the mode rules of the year tallies below.
+            totalAllTimeALL = totalAllTimeALL + 1
+            Select Case strMode
+                Case "CW"
+                    CountAllTime(totalAllTimeCW, DXCCtempCW, DXCCtotalAllTimeCW)
+                Case "MFSK"
+                    If strSubMode = "FT4" Then CountAllTime(totalAllTimeFT4, DXCCtempFT4, DXCCtotalAllTimeFT4)
+                Case "FT8"
+                    CountAllTime(totalAllTimeFT8, DXCCtempFT8, DXCCtotalAllTimeFT8)
+                Case "PSK"
+                    CountAllTime(totalAllTimePSK, DXCCtempPSK, DXCCtotalAllTimePSK)
+                Case "RTTY"
+                    CountAllTime(totalAllTimeRTTY, DXCCtempRTTY, DXCCtotalAllTimeRTTY)
+                Case "SSB"
+                    CountAllTime(totalAllTimeSSB, DXCCtempSSB, DXCCtotalAllTimeSSB)
+                Case Else
+                    CountAllTime(totalAllTimeOthers, DXCCtempOthers, DXCCtotalAllTimeOthers)
+            End Select
 
             'jump for search this year
             If strYear <> strThisYear Then GoTo tag1
@@ -871,23 +927,6 @@ Partial Public Class Form1
             ' not to totalYear, the band table, the mode table or the award lists.
             If posCall <> 0 And posDate <> 0 Then
 
-                'get DXCC
-                posDXCC = InStr(strLine, "<DXCC:")
-                ' Only a one-digit DXCC length is read. "<DXCC:" is 6 characters, so the digit is
-                ' at posDXCC+6 and the value at posDXCC+8. The code is then padded to three digits
-                ' so every key has the same width in the temp lists and matches the three-digit
-                ' codes tested for states below. For example "<DXCC:1>7" gives "007", "<DXCC:2>54"
-                ' gives "054", and a three-digit value is left as it is.
-                lenDXCC = Val(Mid(strLine, posDXCC + 6, 1))
-                strDXCC = Mid(strLine, posDXCC + 8, lenDXCC)
-                ' A one-character "0" is left unpadded, so it stays distinct from any padded code.
-                If lenDXCC = 1 And strDXCC <> "0" Then
-                    strDXCC = "00" + strDXCC
-                ElseIf lenDXCC = 2 Then
-                    ' A two-digit code gets one leading zero, giving three digits.
-                    strDXCC = "0" + strDXCC
-                End If
-
                 'get WAZ
                 posWAZ = InStr(strLine, "<CQZ:")
                 ' When there is no CQZ tag, strWAZ stays as the empty string set at the start of
@@ -1195,13 +1234,6 @@ Partial Public Class Form1
                 Else strGRID = ""
                 End If
 
-                'get Mode and Submode
-                posMode = InStr(strLine, "<MODE:")
-                ' Only a one-digit mode length is read. "<MODE:" is 6 characters, so the digit is
-                ' at posMode+6 and the value at posMode+8. For example "<MODE:3>FT8" gives "FT8".
-                lenMode = Val(Mid(strLine, posMode + 6, 1))
-                strMode = Mid(strLine, posMode + 8, lenMode)
-
                 ' Any mode other than the six named here is noted once in tempMode, separated by
                 ' spaces, in the order first met. These are the same modes that fall into the
                 ' Others buckets below.
@@ -1211,16 +1243,6 @@ Partial Public Class Form1
                     If InStr(tempMode, strMode) = 0 Then
                         tempMode = tempMode + strMode + " "
                     End If
-                End If
-
-                posSubMode = InStr(strLine, "<SUBMODE:")
-
-                If posSubMode <> 0 Then
-                    ' "<SUBMODE:" is 9 characters, so the one-digit length is at posSubMode+9 and
-                    ' the value at posSubMode+11. For example "<SUBMODE:3>FT4" gives "FT4".
-                    lenSubMode = Val(Mid(strLine, posSubMode + 9, 1))
-
-                    strSubMode = Mid(strLine, posSubMode + 11, lenSubMode)
                 End If
 
                 ' totalYear counts every gated record of the selected year, whatever its band or
@@ -1698,6 +1720,8 @@ Partial Public Class Form1
                                 mOthersPSK = mOthersPSK + 1
                         End Select
                         totalAllPSK = totalAllPSK + 1
+                        ' Each PSK submode of the year (PSK31, PSK63 ...) is noted once for Button3's window.
+                        If posSubMode <> 0 And InStr(tempPSK, strSubMode) = 0 Then tempPSK = tempPSK + strSubMode + " "
                         If InStr(tempDXCCPSK, strDXCC) = 0 Then
                             tempDXCCPSK = tempDXCCPSK + strDXCC + vbCrLf
                             totalDXCCPSK = totalDXCCPSK + 1
@@ -1978,6 +2002,22 @@ tag1:
         ShowTable()
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Adds one all-time QSO to a mode, and counts the record's DXCC key once in that mode's list
+    ''' and once in the mixed list.
+    ''' </summary>
+    Private Sub CountAllTime(ByRef totalAllTime As Integer, ByRef DXCCtemp As String, ByRef DXCCtotalAllTime As Integer)
+        totalAllTime = totalAllTime + 1
+        If InStr(DXCCtemp, strDXCC) = 0 Then
+            DXCCtemp = DXCCtemp + strDXCC + vbCrLf
+            DXCCtotalAllTime = DXCCtotalAllTime + 1
+        End If
+        If InStr(DXCCtempMix, strDXCC) = 0 Then
+            DXCCtempMix = DXCCtempMix + strDXCC + vbCrLf
+            DXCCtotalAllTimeMix = DXCCtotalAllTimeMix + 1
+        End If
     End Sub
 
 End Class

@@ -336,7 +336,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Form9.Label3.Text = tempPSK
-        Form9.Label4.Text = tempOthers
+        Form9.Label4.Text = tempMode
 
         With Form9
             If GrayBackcolorToolStripMenuItem.Checked Then
