@@ -50,14 +50,15 @@ Partial Public Class Form1
         Timer1.Enabled = True
     End Sub
     ''' <summary>
-    ''' Call only once per form instance. The Rows.Add calls never remove existing rows, so a second
-    ''' call would append another 13, 4 and 3 rows while the counters below are reset.
+    ''' Runs at the start and before each year's read. Each grid is emptied before its rows are added,
+    ''' so every call leaves the same 13, 4 and 3 rows while the counters below are reset.
     ''' </summary>
     Private Sub ClearTable()
         ' Vyznovení dat v DataGridView1
         With DataGridView1
             ' Thirteen rows: indexes 0 to 11 for months "01" to "12", and index 12 for the Total
             ' row.
+            .Rows.Clear()
             .Rows.Add(13)
             .Rows(0).Cells(0).Value = "01"
             .Rows(1).Cells(0).Value = "02"
@@ -84,6 +85,7 @@ Partial Public Class Form1
 
         ' Vyznovení dat v DataGridView2
         With DataGridView2
+            .Rows.Clear()
             .Rows.Add(4)
             'Inicializace vymazání dat
             For _rowIndex = 0 To 3
@@ -102,6 +104,7 @@ Partial Public Class Form1
 
         ' Vyznovení dat v DataGridView5
         With DataGridView5
+            .Rows.Clear()
             .Rows.Add(3)
             ' Row 0 of DataGridView5 holds text headings, not counts. Rows 1 and 2 are not filled
             ' here.
@@ -657,7 +660,7 @@ Partial Public Class Form1
 
         'předvyplnění ListBoxu 
         With Form6.ListBox1
-            ' Items.Clear runs first, so repeated calls do not duplicate list entries, unlike the
+            ' Items.Clear runs first, so repeated calls do not duplicate list entries, like the
             ' grid rows above. Zones are zero-padded "01" to "40".
             .Items.Clear()
             .Items.Add("01")
@@ -767,6 +770,8 @@ Partial Public Class Form1
             .Items.Add("OC")
             .Items.Add("SA")
         End With
+        ' ReadADIF fills the grid square list again with the squares of the year it reads.
+        Form6.ListBox4.Items.Clear()
 
         ' Vynulování Sloupcove grafu
         day01 = 0

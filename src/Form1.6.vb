@@ -202,7 +202,8 @@ Partial Public Class Form1
 
                 ' Rows are appended before WAZ, WAS and WAC but not before Grid. The grid must
                 ' therefore already hold two rows, so that index 4 exists after three Adds. Each
-                ' call to ShowTable appends three more rows.
+                ' call to ShowTable appends three more rows, which ClearTable removes before the
+                ' next read.
                 .Rows.Add()
                 .Rows(1).HeaderCell.Value = "WAZ"
                 .Rows(1).Cells(0).Value = totalWAZCW

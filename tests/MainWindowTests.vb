@@ -59,6 +59,16 @@ Public Class MainWindowTests
         ' This year's December has two 160m contacts; the year before has one.
         Assert.Equal(1.0, Values(Form.Chart5, "160m")(Array.IndexOf(Labels(Form.Chart5), "12")))
         Assert.Equal({"1", "0", "1", "0", "0", "1", "0", "3"}, Cells(Form.DataGridView2.Rows(0)))
+
+        ' Back to this year: the grids keep the rows of the first read, and the grid square list
+        ' holds this year's CW squares once each.
+        Dim awardRows = Form.DataGridView2.Rows.Count
+        Form.ComboBox1.SelectedItem = CStr(ThisYear)
+        Raise(Form.ComboBox1, "OnSelectionChangeCommitted", EventArgs.Empty)
+        Assert.Equal(13, Form.DataGridView1.Rows.Count)
+        Assert.Equal(awardRows, Form.DataGridView2.Rows.Count)
+        Assert.Equal(3, Form.DataGridView5.Rows.Count)
+        Assert.Equal({"FN31 W1AW", "EM10 K4XYZ"}, Forms.Form6.ListBox4.Items.Cast(Of String)())
     End Sub
 
     <Fact>
