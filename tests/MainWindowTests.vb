@@ -50,6 +50,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ChoosingAnotherYearShowsOnlyThatYear()
         Start(WriteLog(MainLog))
+        Dim awardRows = Form.DataGridView2.Rows.Count
 
         Form.ComboBox1.SelectedItem = CStr(ThisYear - 1)
         Raise(Form.ComboBox1, "OnSelectionChangeCommitted", EventArgs.Empty)
@@ -62,7 +63,6 @@ Public Class MainWindowTests
 
         ' Back to this year: the grids keep the rows of the first read, and the grid square list
         ' holds this year's CW squares once each.
-        Dim awardRows = Form.DataGridView2.Rows.Count
         Form.ComboBox1.SelectedItem = CStr(ThisYear)
         Raise(Form.ComboBox1, "OnSelectionChangeCommitted", EventArgs.Empty)
         Assert.Equal(13, Form.DataGridView1.Rows.Count)
