@@ -132,7 +132,7 @@ Partial Public Class Form1
                 Case "CW"
                     CountAllTime(totalAllTimeCW, DXCCtempCW, DXCCtotalAllTimeCW)
                 Case "MFSK"
-                    If strSubMode = "FT4" Then CountAllTime(totalAllTimeFT4, DXCCtempFT4, DXCCtotalAllTimeFT4)
+                    If strSubMode = "FT4" Then CountAllTime(totalAllTimeFT4, DXCCtempFT4, DXCCtotalAllTimeFT4) Else CountAllTime(totalAllTimeOthers, DXCCtempOthers, DXCCtotalAllTimeOthers)
                 Case "FT8"
                     CountAllTime(totalAllTimeFT8, DXCCtempFT8, DXCCtotalAllTimeFT8)
                 Case "PSK"
@@ -1235,8 +1235,8 @@ Partial Public Class Form1
                 End If
 
                 ' Any mode other than the six named here is noted once in tempMode, separated by
-                ' spaces, in the order first met. These are the same modes that fall into the
-                ' Others buckets below.
+                ' spaces, in the order first met. These are the modes that fall into the Others
+                ' buckets below, except MFSK, whose records that are not FT4 go there unlisted.
                 If strMode <> "CW" And strMode <> "MFSK" And
                    strMode <> "FT8" And strMode <> "PSK" And
                     strMode <> "RTTY" And strMode <> "SSB" Then
@@ -1445,10 +1445,10 @@ Partial Public Class Form1
                 End Select
 
                 'Summary each Mode
-                Select Case strMode
+                Select Case If(strMode = "MFSK" And strSubMode <> "FT4", "Others", strMode)
                     ' Mode summary: for each mode this raises its per-band counter, its overall
                     ' count, and its own and shared award lists. A band outside the ten listed
-                    ' goes to mOthers<mode>.
+                    ' goes to mOthers<mode>. An MFSK record whose submode is not FT4 goes to Others.
                     Case "CW"
                         Select Case strBand
                             Case "160m"
@@ -1540,13 +1540,10 @@ Partial Public Class Form1
 
                         'FT4
                     Case "MFSK"
-                        ' MFSK records count in the mode summary only when the submode is FT4. An
-                        ' MFSK record with any other submode adds nothing here and does not fall
-                        ' through to the Others branch, so it touches none of the mode-summary
-                        ' totals or award lists. In the band summary above, the same record is
-                        ' still counted in total<band> and in mFT4<band>, which take every MFSK
-                        ' record whatever its submode. The two tables can therefore disagree for
-                        ' MFSK.
+                        ' Only MFSK records whose submode is FT4 reach this branch; the others are
+                        ' counted in the Others branch. In the band summary above, every MFSK
+                        ' record is counted in total<band> and in mFT4<band>, whatever its
+                        ' submode. The two tables can therefore disagree for MFSK.
                         If strSubMode = "FT4" Then
                             Select Case strBand
                                 Case "160m"

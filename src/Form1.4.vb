@@ -18,9 +18,10 @@ Partial Public Class Form1
                     Case "CW"
                         total01CW = total01CW + 1
                     ' FT4 totals come only from records whose mode is MFSK and whose submode is
-                    ' exactly "FT4". A record with mode "FT4" falls through to Others.
+                    ' exactly "FT4". An MFSK record with another submode, and a record with mode
+                    ' "FT4", are counted under Others.
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total01FT4 = total01FT4 + 1
+                        If strSubMode = "FT4" Then total01FT4 = total01FT4 + 1 Else total01Others = total01Others + 1
                     ' FT8 is matched on the mode itself, not on a submode as FT4 is.
                     Case "FT8"
                         total01FT8 = total01FT8 + 1
@@ -40,7 +41,7 @@ Partial Public Class Form1
                     Case "CW"
                         total02CW = total02CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total02FT4 = total02FT4 + 1
+                        If strSubMode = "FT4" Then total02FT4 = total02FT4 + 1 Else total02Others = total02Others + 1
                     Case "FT8"
                         total02FT8 = total02FT8 + 1
                     Case "PSK"
@@ -57,7 +58,7 @@ Partial Public Class Form1
                     Case "CW"
                         total03CW = total03CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total03FT4 = total03FT4 + 1
+                        If strSubMode = "FT4" Then total03FT4 = total03FT4 + 1 Else total03Others = total03Others + 1
                     Case "FT8"
                         total03FT8 = total03FT8 + 1
                     Case "PSK"
@@ -74,7 +75,7 @@ Partial Public Class Form1
                     Case "CW"
                         total04CW = total04CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total04FT4 = total04FT4 + 1
+                        If strSubMode = "FT4" Then total04FT4 = total04FT4 + 1 Else total04Others = total04Others + 1
                     Case "FT8"
                         total04FT8 = total04FT8 + 1
                     Case "PSK"
@@ -91,7 +92,7 @@ Partial Public Class Form1
                     Case "CW"
                         total05CW = total05CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total05FT4 = total05FT4 + 1
+                        If strSubMode = "FT4" Then total05FT4 = total05FT4 + 1 Else total05Others = total05Others + 1
                     Case "FT8"
                         total05FT8 = total05FT8 + 1
                     Case "PSK"
@@ -108,7 +109,7 @@ Partial Public Class Form1
                     Case "CW"
                         total06CW = total06CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total06FT4 = total06FT4 + 1
+                        If strSubMode = "FT4" Then total06FT4 = total06FT4 + 1 Else total06Others = total06Others + 1
                     Case "FT8"
                         total06FT8 = total06FT8 + 1
                     Case "PSK"
@@ -125,7 +126,7 @@ Partial Public Class Form1
                     Case "CW"
                         total07CW = total07CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total07FT4 = total07FT4 + 1
+                        If strSubMode = "FT4" Then total07FT4 = total07FT4 + 1 Else total07Others = total07Others + 1
                     Case "FT8"
                         total07FT8 = total07FT8 + 1
                     Case "PSK"
@@ -142,7 +143,7 @@ Partial Public Class Form1
                     Case "CW"
                         total08CW = total08CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total08FT4 = total08FT4 + 1
+                        If strSubMode = "FT4" Then total08FT4 = total08FT4 + 1 Else total08Others = total08Others + 1
                     Case "FT8"
                         total08FT8 = total08FT8 + 1
                     Case "PSK"
@@ -159,7 +160,7 @@ Partial Public Class Form1
                     Case "CW"
                         total09CW = total09CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total09FT4 = total09FT4 + 1
+                        If strSubMode = "FT4" Then total09FT4 = total09FT4 + 1 Else total09Others = total09Others + 1
                     Case "FT8"
                         total09FT8 = total09FT8 + 1
                     Case "PSK"
@@ -176,7 +177,7 @@ Partial Public Class Form1
                     Case "CW"
                         total10CW = total10CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total10FT4 = total10FT4 + 1
+                        If strSubMode = "FT4" Then total10FT4 = total10FT4 + 1 Else total10Others = total10Others + 1
                     Case "FT8"
                         total10FT8 = total10FT8 + 1
                     Case "PSK"
@@ -193,7 +194,7 @@ Partial Public Class Form1
                     Case "CW"
                         total11CW = total11CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total11FT4 = total11FT4 + 1
+                        If strSubMode = "FT4" Then total11FT4 = total11FT4 + 1 Else total11Others = total11Others + 1
                     Case "FT8"
                         total11FT8 = total11FT8 + 1
                     Case "PSK"
@@ -210,7 +211,7 @@ Partial Public Class Form1
                     Case "CW"
                         total12CW = total12CW + 1
                     Case "MFSK"
-                        If strSubMode = "FT4" Then total12FT4 = total12FT4 + 1
+                        If strSubMode = "FT4" Then total12FT4 = total12FT4 + 1 Else total12Others = total12Others + 1
                     Case "FT8"
                         total12FT8 = total12FT8 + 1
                     Case "PSK"

@@ -350,10 +350,12 @@ countMode:
                 Case "CW"
                     pCW = pCW + 1
                 Case "MFSK"
-                    ' An MFSK record is counted only when its submode is FT4. MFSK records with
-                    ' any other submode go into no column.
+                    ' An MFSK record is counted as FT4 only when its submode is FT4. MFSK records
+                    ' with any other submode go into Others.
                     If strSubMode = "FT4" Then
                         pFT4 = pFT4 + 1
+                    Else
+                        pOthers = pOthers + 1
                     End If
                 Case "FT8"
                     pFT8 = pFT8 + 1

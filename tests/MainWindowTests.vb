@@ -8,13 +8,14 @@ Public Class MainWindowTests
     Public Sub StartShowsThisYearsSummary()
         Start(WriteLog(MainLog))
 
-        ' CW, FT4, FT8, PSK, RTTY, SSB, Others, then every record of the year (the MFSK one that
-        ' is not FT4 too).
-        Assert.Equal({"3", "1", "1", "3", "1", "1", "2", "13"}, Cells(Form.DataGridView1.Rows(12)))
+        ' CW, FT4, FT8, PSK, RTTY, SSB, Others, then every record of the year. The MFSK record that
+        ' is not FT4 counts under Others, in its month as in the Total row.
+        Assert.Equal({"3", "1", "1", "3", "1", "1", "3", "13"}, Cells(Form.DataGridView1.Rows(12)))
+        Assert.Equal(3.0, Values(Form.Chart1, "Others").Sum())
         Assert.Equal("3", CStr(Form.DataGridView1.Rows(2).Cells(0).Value))
         Assert.Equal("03", CStr(Form.DataGridView1.Rows(2).HeaderCell.Value))
         ' Distinct DXCC per mode, and over all modes.
-        Assert.Equal({"1", "1", "1", "1", "1", "1", "2", "7"}, Cells(Form.DataGridView2.Rows(0)))
+        Assert.Equal({"1", "1", "1", "1", "1", "1", "3", "8"}, Cells(Form.DataGridView2.Rows(0)))
         ' States: DC counts as MD.
         Assert.Equal({"2", "0", "0", "0", "0", "1", "0", "3"}, Cells(Form.DataGridView2.Rows(2)))
         Assert.Equal({"1", "1", "1", "5", "3", "1", "1"}, Cells(Form.DataGridView3.Rows(0), 1))
@@ -43,8 +44,8 @@ Public Class MainWindowTests
     Public Sub AllTimeRowsCountTheWholeLog()
         Start(WriteLog(MainLog))
 
-        Assert.Equal({"QSO", "5", "1", "2", "3", "1", "2", "2", "17"}, Cells(Form.DataGridView5.Rows(1)))
-        Assert.Equal({"DXCC", "2", "1", "1", "1", "1", "2", "2", "8"}, Cells(Form.DataGridView5.Rows(2)))
+        Assert.Equal({"QSO", "5", "1", "2", "3", "1", "2", "3", "17"}, Cells(Form.DataGridView5.Rows(1)))
+        Assert.Equal({"DXCC", "2", "1", "1", "1", "1", "2", "3", "9"}, Cells(Form.DataGridView5.Rows(2)))
     End Sub
 
     <Fact>

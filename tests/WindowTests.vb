@@ -34,7 +34,7 @@ Public Class WindowTests
         Assert.Equal(Years, Labels(chart))
         Assert.Equal({1.0, 1.0, 3.0}, Values(chart, "CW"))
         Assert.Equal({0.0, 1.0, 1.0}, Values(chart, "SSB"))
-        Assert.Equal({0.0, 0.0, 2.0}, Values(chart, "Others"))
+        Assert.Equal({0.0, 0.0, 3.0}, Values(chart, "Others"))
     End Sub
 
     <Fact>
