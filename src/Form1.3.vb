@@ -53,11 +53,14 @@ Partial Public Class Form1
             ' Clearing the buffer here starts the next record fresh after each <EOR> line.
             strTemp2 = ""
 
-            ' These three award keys are cleared for each record so that a record without a STATE,
-            ' CQZ or GRIDSQUARE tag does not reuse the previous record's value.
+            ' These award keys and the submode are cleared for each record so that a record without
+            ' a STATE, CQZ, GRIDSQUARE, CONT or SUBMODE tag does not reuse the previous record's value.
             strWAS = ""
             strWAZ = ""
             strGRID = ""
+            strWAC = ""
+            strWAC2 = ""
+            strSubMode = ""
             ' Counted here, so numAll includes records that are later dropped by the year filter
             ' or the CALL and QSO_DATE test.
             numAll = numAll + 1

@@ -317,6 +317,7 @@ Partial Public Class Form1
             'SUBMODE 20200304
             posSubMode = InStr(strLine, "<SUBMODE:")
             If posSubMode = 0 Then
+                strSubMode = ""
             Else
                 ''SUBMODE 20200309
                 lenSubMode = Val(Mid(strLine, posSubMode + 9, 1))

@@ -12,4 +12,12 @@ Public Class ReadingRulesTests
         Assert.Equal("3", CStr(Form.DataGridView5.Rows(2).Cells(1).Value))
     End Sub
 
+    <Fact>
+    Public Sub ARecordWithoutAContinentIsNotCreditedWithTheOneBefore()
+        Start(WriteLog(Qso(0, 1, 1, "20m", "CW", cont:="EU"), Qso(0, 1, 2, "20m", "CW")))
+
+        ' AF, AS, EU, NA, OC, SA, AN
+        Assert.Equal({"0", "0", "1", "0", "0", "0", "0"}, Cells(Form.DataGridView3.Rows(0), 1))
+    End Sub
+
 End Class
