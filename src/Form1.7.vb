@@ -55,7 +55,7 @@ Partial Public Class Form1
 
         ClearTable()
         ' The chosen year is stored before ReadADIF is called.
-        strThisYear = ComboBox1.Text
+        strThisYear = ComboBox1.SelectedItem
         ReadADIF()
         ' Moves focus off the combo box so later arrow keys or mouse-wheel turns do not change the
         ' year again.
