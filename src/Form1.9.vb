@@ -152,6 +152,7 @@ Partial Public Class Form1
 
             ' The row order is fixed: 0 Rcvd, 1 Sent, 2 %. GetData_8 reads the counts back from
             ' these positions.
+            .Rows.Clear()
             .Rows.Add(3)
 
             .AllowUserToAddRows = False
