@@ -344,7 +344,7 @@ Partial Public Class Form1
         PopulateChart2()
         PopulateContinentChart()
         PopulateBandModeChart()
-        Chart_XX()
+        PopulateMonthBandChart()
 
         Chart_QSObyDay()
 

@@ -372,23 +372,23 @@ Partial Public Class Form1
     ''' <summary>
     ''' One stacked bar per month, with one segment per band.
     ''' </summary>
-    Private Sub Chart_XX()
+    Private Sub PopulateMonthBandChart()
         ' Data binding to DataTable
         Chart5.Series.Clear()
         ' Create DataSet from this DataTable
-        Dim setXX As DataSet = GetData_XX()
+        Dim set5 As DataSet = GetMonthBandData()
 
         ' Bind the DataSet to the chart
-        Chart5.DataSource = setXX
+        Chart5.DataSource = set5
 
         '   Add series to the chart. 
-        For I = 1 To setXX.Tables(0).Columns.Count - 1
+        For I = 1 To set5.Tables(0).Columns.Count - 1
             ' Series names are the band column names, so each name is unique within one call.
-            Dim n = setXX.Tables(0).Columns(I).ColumnName
+            Dim n = set5.Tables(0).Columns(I).ColumnName
 
             Chart5.Series.Add(n)
             Chart5.Series(n).ChartType = SeriesChartType.StackedBar
-            Chart5.Series(n).XValueMember = setXX.Tables(0).Columns(0).ColumnName.ToString()
+            Chart5.Series(n).XValueMember = set5.Tables(0).Columns(0).ColumnName.ToString()
             Chart5.ChartAreas(0).AxisY.MajorGrid.Enabled = True
             Chart5.Series(n).YValueMembers = n
             Chart5.ChartAreas(0).AxisX.MajorGrid.Enabled = False
@@ -411,12 +411,12 @@ Partial Public Class Form1
     ''' Rows run from December down to January. A bar chart draws its first category at the bottom,
     ''' so January ends up at the top.
     ''' </summary>
-    Private Function GetData_XX() As DataSet
+    Private Function GetMonthBandData() As DataSet
 
         Dim tempSet As DataSet = New DataSet()
         Dim tempTable As DataTable = New DataTable()
 
-        tempTable.Columns.Add("Band", Type.GetType("System.String"))
+        tempTable.Columns.Add("Month", Type.GetType("System.String"))
         tempTable.Columns.Add("160m", Type.GetType("System.Int32"))
         tempTable.Columns.Add("80m", Type.GetType("System.Int32"))
         tempTable.Columns.Add("40m", Type.GetType("System.Int32"))
