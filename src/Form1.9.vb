@@ -150,7 +150,7 @@ Partial Public Class Form1
 
         With Form8.DataGridView1
 
-            ' The row order is fixed: 0 Rcvd, 1 Sent, 2 %. GetData_8 reads the counts back from
+            ' The row order is fixed: 0 Rcvd, 1 Sent, 2 %. GetQslData reads the counts back from
             ' these positions.
             .Rows.Clear()
             .Rows.Add(3)
@@ -207,28 +207,28 @@ Partial Public Class Form1
         End With
 
         ' The chart reads its values from the grid, so the grid must be filled before this call.
-        Chart_8()
+        UpdateForm8Chart()
 
         Form8.Show()
 
     End Sub
-    Private Sub Chart_8()
+    Private Sub UpdateForm8Chart()
 
         Form8.Chart1.Series.Clear()
 
-        Dim dt As DataSet = GetData_8()
-        Form8.Chart1.DataSource = dt
+        Dim ds As DataSet = GetQslData()
+        Form8.Chart1.DataSource = ds
 
         ' Column 0 holds the category label and is used as the X values, so series start at column
         ' 1.
-        For i As Integer = 1 To dt.Tables(0).Columns.Count - 1
+        For i As Integer = 1 To ds.Tables(0).Columns.Count - 1
 
-            Dim s As String = dt.Tables(0).Columns(i).ColumnName
+            Dim s As String = ds.Tables(0).Columns(i).ColumnName
 
 
             Form8.Chart1.Series.Add(s)
             Form8.Chart1.Series(s).ChartType = DataVisualization.Charting.SeriesChartType.Bar
-            Form8.Chart1.Series(s).XValueMember = dt.Tables(0).Columns(0).ColumnName.ToString
+            Form8.Chart1.Series(s).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
 
             Form8.Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Form8.Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False
@@ -269,7 +269,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Function GetData_8() As DataSet
+    Private Function GetQslData() As DataSet
 
         Dim ds As New DataSet
         Dim dt As New DataTable
@@ -300,7 +300,7 @@ Partial Public Class Form1
         dr(2) = Form8.DataGridView1.Rows(0).Cells(3).Value
         ds.Tables(0).Rows.Add(dr)
 
-        GetData_8 = ds
+        GetQslData = ds
     End Function
 
     Private Sub QSOYearToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QSOYearToolStripMenuItem.Click
