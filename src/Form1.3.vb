@@ -1984,7 +1984,7 @@ Partial Public Class Form1
 
                 'check
                 Check()
-                Check_X()
+                CountBandMonth()
 
             End If
 ' Target of every GoTo tag1 above, used to skip to the next line: a blank line, a line without

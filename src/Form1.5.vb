@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' caller must set both before each call. Calling again for the same contact counts it twice,
     ''' since nothing here tracks which contacts were already counted.
     ''' </summary>
-    Private Sub Check_X()
+    Private Sub CountBandMonth()
         ' strMonth must be a two-digit, zero-padded month from "01" to "12". A value such as "1",
         ' "13" or an empty string matches no case, and the call then changes no tally.
         Select Case strMonth
