@@ -37,7 +37,7 @@ Partial Public Class Form1
             ' into the joined record string.
             strTemp = LineInput(1)
             'skip line is no data
-            If strTemp = "" Then GoTo tag1
+            If strTemp = "" Then GoTo NextLine
             ''check <eor> exist
             If InStr(strTemp, "<EOR>") = 0 Then
                 ' A record can span several physical lines. Lines are joined with no separator
@@ -45,7 +45,7 @@ Partial Public Class Form1
                 ' carried in strTemp2, so it ends up at the front of the first record's string,
                 ' and the tag searches below take the first match in that string.
                 strTemp2 = strTemp2 + strTemp
-                GoTo tag1
+                GoTo NextLine
             End If
             ' Text after <EOR> on the same line stays in this record's string and does not start
             ' the next record.
@@ -149,7 +149,7 @@ Partial Public Class Form1
             End Select
 
             'jump for search this year
-            If strYear <> strThisYear Then GoTo tag1
+            If strYear <> strThisYear Then GoTo NextLine
             ' Month and day stay two-character text, so they match the "01" to "31" cases and
             ' strThisMonth without conversion.
             strMonth = Mid(strDate, 5, 2)
@@ -1987,9 +1987,9 @@ Partial Public Class Form1
                 CountBandMonth()
 
             End If
-' Target of every GoTo tag1 above, used to skip to the next line: a blank line, a line without
+' Target of every GoTo NextLine above, used to skip to the next line: a blank line, a line without
 ' <EOR> still being gathered, or a record of another year.
-tag1:
+NextLine:
         End While
         ' Closing here frees file number 1 so the next call can open it again.
         FileClose(1)
