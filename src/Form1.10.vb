@@ -271,7 +271,7 @@ Partial Public Class Form1
             Chart6.Series(ColumnName).ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.StackedColumn
             ' Every series shares column 0 as its X member. Rows then stack per X value, for
             ' example a day with 3 and 5 in two columns shows a column 8 high.
-            Chart6.Series(ColumnName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+            Chart6.Series(ColumnName).XValueMember = ds.Tables(0).Columns(0).ColumnName
             Chart6.ChartAreas(0).AxisY.MajorGrid.Enabled = True
             Chart6.Series(ColumnName).YValueMembers = ColumnName
             Chart6.ChartAreas(0).AxisX.MajorGrid.Enabled = False

@@ -381,7 +381,7 @@ Partial Public Class Form1
             Dim seriesName As String = myDs.Tables(0).Columns(Column).ColumnName
             Chart1.Series.Add(seriesName)
             Chart1.Series(seriesName).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
-            Chart1.Series(seriesName).XValueMember = myDs.Tables(0).Columns(0).ColumnName.ToString
+            Chart1.Series(seriesName).XValueMember = myDs.Tables(0).Columns(0).ColumnName
 
             Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
 
@@ -474,7 +474,7 @@ Partial Public Class Form1
             Dim seriesName As String = myDs.Tables(0).Columns(Column).ColumnName
             Chart2.Series.Add(seriesName)
             Chart2.Series(seriesName).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
-            Chart2.Series(seriesName).XValueMember = myDs.Tables(0).Columns(0).ColumnName.ToString
+            Chart2.Series(seriesName).XValueMember = myDs.Tables(0).Columns(0).ColumnName
 
             Chart2.ChartAreas(0).AxisX.MajorGrid.Enabled = False
 

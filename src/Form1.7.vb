@@ -98,7 +98,7 @@ Partial Public Class Form1
             Dim n = set3.Tables(0).Columns(I).ColumnName
             Chart3.Series.Add(n)
             Chart3.Series(n).ChartType = SeriesChartType.Bar
-            Chart3.Series(n).XValueMember = set3.Tables(0).Columns(0).ColumnName.ToString()
+            Chart3.Series(n).XValueMember = set3.Tables(0).Columns(0).ColumnName
             Chart3.ChartAreas(0).AxisY.MajorGrid.Enabled = True
             Chart3.Series(n).YValueMembers = n
             Chart3.ChartAreas(0).AxisX.MajorGrid.Enabled = False
@@ -201,7 +201,7 @@ Partial Public Class Form1
             Dim n = set4.Tables(0).Columns(I).ColumnName
             Chart4.Series.Add(n)
             Chart4.Series(n).ChartType = SeriesChartType.StackedBar
-            Chart4.Series(n).XValueMember = set4.Tables(0).Columns(0).ColumnName.ToString()
+            Chart4.Series(n).XValueMember = set4.Tables(0).Columns(0).ColumnName
             Chart4.ChartAreas(0).AxisY.MajorGrid.Enabled = True
             Chart4.Series(n).YValueMembers = n
             Chart4.ChartAreas(0).AxisX.MajorGrid.Enabled = False
@@ -388,7 +388,7 @@ Partial Public Class Form1
 
             Chart5.Series.Add(n)
             Chart5.Series(n).ChartType = SeriesChartType.StackedBar
-            Chart5.Series(n).XValueMember = set5.Tables(0).Columns(0).ColumnName.ToString()
+            Chart5.Series(n).XValueMember = set5.Tables(0).Columns(0).ColumnName
             Chart5.ChartAreas(0).AxisY.MajorGrid.Enabled = True
             Chart5.Series(n).YValueMembers = n
             Chart5.ChartAreas(0).AxisX.MajorGrid.Enabled = False
@@ -706,7 +706,7 @@ Partial Public Class Form1
             Form4.Chart1.Series(n).Label = ""
             Form4.Chart1.Series(n).Font = New Font("Arial", 8, FontStyle.Bold)
 
-            Form4.Chart1.Series(n).XValueMember = set5.Tables(0).Columns(0).ColumnName.ToString()
+            Form4.Chart1.Series(n).XValueMember = set5.Tables(0).Columns(0).ColumnName
             Form4.Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Form4.Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False
             Form4.Chart1.Series(n).YValueMembers = n

@@ -66,7 +66,7 @@ Partial Public Class Form1
 
             Form5.Chart1.Series(yValueSeriesName).Font = New Font("Arial", 8.0F, System.Drawing.FontStyle.Bold)
 
-            Form5.Chart1.Series(yValueSeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString()
+            Form5.Chart1.Series(yValueSeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName
 
             Form5.Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Form5.Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False
@@ -172,7 +172,7 @@ Partial Public Class Form1
 
             Form7.Chart1.Series(yValueSeriesName).Font = New Font("Arial", 8.0F, System.Drawing.FontStyle.Bold)
 
-            Form7.Chart1.Series(yValueSeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString()
+            Form7.Chart1.Series(yValueSeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName
 
             Form7.Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Form7.Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False

@@ -228,7 +228,7 @@ Partial Public Class Form1
 
             Form8.Chart1.Series.Add(s)
             Form8.Chart1.Series(s).ChartType = DataVisualization.Charting.SeriesChartType.Bar
-            Form8.Chart1.Series(s).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+            Form8.Chart1.Series(s).XValueMember = ds.Tables(0).Columns(0).ColumnName
 
             Form8.Chart1.ChartAreas(0).AxisX.MajorGrid.Enabled = False
             Form8.Chart1.ChartAreas(0).AxisX.MinorGrid.Enabled = False
