@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.DataVisualization.Charting
 
-''' <summary>The main window's jobs of shared/jobs.md: J1-J4, J10, J14, J15 and E.</summary>
+''' <summary>The main window's jobs: summary, year box, charts, tooltips, theme, grids, closing.</summary>
 Public Class MainWindowTests
     Inherits Form1Driver
 

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.DataVisualization.Charting
 
-''' <summary>The jobs that open a file dialog or another window: J5-J9 and J11-J13 of shared/jobs.md.</summary>
+''' <summary>The jobs that open a file dialog or another window.</summary>
 Public Class WindowTests
     Inherits Form1Driver
 
