@@ -4,38 +4,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-    'Required by the Windows Form Designer
-
     ''' <summary>
     ''' Builds a fresh DataSet with one table of 31 rows, day "01" to "31", and eleven columns:
     ''' the day label followed by contact counts for 160m through 6m. Each call returns a new
